@@ -48,6 +48,9 @@ Partial Public Class MainForm
 
     Private Sub BindGrid(key As String, table As DataTable)
         Dim grid As DataGridView = grids(key)
+        ' Under Mono a grid on a tab page not shown yet has no handle, and binds again when its tab
+        ' is first shown, dropping the captions and formats set below. Its handle is made first.
+        Dim gridHandle As IntPtr = grid.Handle
         grid.DataSource = table
         For Each column As DataGridViewColumn In grid.Columns
             column.MinimumWidth = 70
