@@ -800,7 +800,8 @@ Public Class ApacheLogParser
         End If
 
         Dim uri As Uri = Nothing
-        If Uri.TryCreate(requestTarget, UriKind.Absolute, uri) Then
+        ' Mono also reads a plain path such as /a?b as an absolute file URI; that stays a path.
+        If Uri.TryCreate(requestTarget, UriKind.Absolute, uri) AndAlso Not uri.IsFile Then
             If Not String.IsNullOrWhiteSpace(uri.AbsolutePath) Then
                 Return uri.AbsolutePath
             End If
