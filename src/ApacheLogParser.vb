@@ -551,8 +551,8 @@ Public Class ApacheLogParser
     End Function
 
     ''' <summary>
-    ''' IPAddress.TryParse also accepts short forms such as a bare number, so FindIpIndex takes the
-    ''' first plain token that passes this test.
+    ''' IPAddress.TryParse also accepts short forms such as a bare number, so an IPv4 address must
+    ''' also have four dotted parts. Otherwise a status or byte count would pass as the address.
     ''' </summary>
     Private Shared Function IsIpAddress(value As String) As Boolean
         If String.IsNullOrWhiteSpace(value) Then
@@ -561,7 +561,8 @@ Public Class ApacheLogParser
 
         Dim trimmedValue As String = value.Trim().TrimEnd(","c)
         Dim parsed As IPAddress = Nothing
-        Return IPAddress.TryParse(trimmedValue, parsed)
+        Return IPAddress.TryParse(trimmedValue, parsed) AndAlso
+               (parsed.AddressFamily <> Sockets.AddressFamily.InterNetwork OrElse trimmedValue.Split("."c).Length = 4)
     End Function
 
     ''' <summary>

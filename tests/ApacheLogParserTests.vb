@@ -49,6 +49,9 @@ Public Class ApacheLogParserTests
                      {entry.Host, entry.IpAddress, entry.Identity, entry.AuthUser, entry.Method, entry.RequestTarget, entry.Protocol, entry.StatusCode, entry.Referrer, entry.UserAgent})
         ' A "-" size counts as nothing sent.
         Assert.Equal(0L, entry.BytesSent)
+        ' A host name in place of the address leaves the address empty; the status is no address.
+        Dim named As ParsedLogEntry = Parse("client.example.net - - [10/Oct/2023:13:55:36 +0300] ""GET / HTTP/1.1"" 200 512")
+        Assert.Equal({"", "200"}, {named.IpAddress, named.StatusCode})
     End Sub
 
     <Fact>
