@@ -74,7 +74,7 @@ Public Class ApacheLogParser
                 MarkField(usedTokens, fieldNames, identityIndex, "ident")
             End If
 
-            Dim authUserIndex As Integer = FindNextUnmarkedPlain(tokens, usedTokens, identityIndex + 1, timeIndex - 1)
+            Dim authUserIndex As Integer = FindNextUnmarkedPlain(tokens, usedTokens, Math.Max(identityIndex, ipIndex) + 1, timeIndex - 1)
             If authUserIndex >= 0 Then
                 result.AuthUser = tokens(authUserIndex).Text
                 MarkField(usedTokens, fieldNames, authUserIndex, "auth_user")
