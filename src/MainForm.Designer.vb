@@ -98,12 +98,12 @@ Partial Class MainForm
     Private copyRowMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private copyColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents linksPanel As FlowLayoutPanel
-    Friend WithEvents LinkLabel1 As LinkLabel
-    Friend WithEvents LinkLabel2 As LinkLabel
-    Friend WithEvents LinkLabel3 As LinkLabel
-    Friend WithEvents LinkLabel4 As LinkLabel
-    Friend WithEvents LinkLabel5 As LinkLabel
-    Friend WithEvents LinkLabel6 As LinkLabel
+    Friend WithEvents siteLink As LinkLabel
+    Friend WithEvents blogLink As LinkLabel
+    Friend WithEvents androidGamesLink As LinkLabel
+    Friend WithEvents androidAppsLink As LinkLabel
+    Friend WithEvents webServicesLink As LinkLabel
+    Friend WithEvents windowsAppsLink As LinkLabel
 
     Private ReadOnly grids As Dictionary(Of String, System.Windows.Forms.DataGridView)
     Private selectedFiles As String()

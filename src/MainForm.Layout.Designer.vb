@@ -138,12 +138,12 @@ Partial Class MainForm
         Me.analysisWorker = New System.ComponentModel.BackgroundWorker()
         Me.interfaceToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Me.linksPanel = New System.Windows.Forms.FlowLayoutPanel()
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel3 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel4 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel5 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel6 = New System.Windows.Forms.LinkLabel()
+        Me.siteLink = New System.Windows.Forms.LinkLabel()
+        Me.blogLink = New System.Windows.Forms.LinkLabel()
+        Me.androidGamesLink = New System.Windows.Forms.LinkLabel()
+        Me.androidAppsLink = New System.Windows.Forms.LinkLabel()
+        Me.webServicesLink = New System.Windows.Forms.LinkLabel()
+        Me.windowsAppsLink = New System.Windows.Forms.LinkLabel()
         Me.rootLayout.SuspendLayout()
         Me.headerPanel.SuspendLayout()
         Me.headerTextPanel.SuspendLayout()
@@ -1902,12 +1902,12 @@ Partial Class MainForm
         Me.linksPanel.AutoScroll = True
         Me.linksPanel.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.linksPanel.BackColor = System.Drawing.Color.Transparent
-        Me.linksPanel.Controls.Add(Me.LinkLabel1)
-        Me.linksPanel.Controls.Add(Me.LinkLabel2)
-        Me.linksPanel.Controls.Add(Me.LinkLabel3)
-        Me.linksPanel.Controls.Add(Me.LinkLabel4)
-        Me.linksPanel.Controls.Add(Me.LinkLabel5)
-        Me.linksPanel.Controls.Add(Me.LinkLabel6)
+        Me.linksPanel.Controls.Add(Me.siteLink)
+        Me.linksPanel.Controls.Add(Me.blogLink)
+        Me.linksPanel.Controls.Add(Me.androidGamesLink)
+        Me.linksPanel.Controls.Add(Me.androidAppsLink)
+        Me.linksPanel.Controls.Add(Me.webServicesLink)
+        Me.linksPanel.Controls.Add(Me.windowsAppsLink)
         Me.linksPanel.Dock = System.Windows.Forms.DockStyle.Right
         Me.linksPanel.Location = New System.Drawing.Point(579, 14)
         Me.linksPanel.Name = "linksPanel"
@@ -1916,95 +1916,95 @@ Partial Class MainForm
         Me.linksPanel.TabIndex = 2
         Me.linksPanel.WrapContents = False
         '
-        'LinkLabel1
+        'siteLink
         '
-        Me.LinkLabel1.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
-        Me.LinkLabel1.AutoSize = True
-        Me.LinkLabel1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.LinkLabel1.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkLabel1.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel1.Location = New System.Drawing.Point(3, 20)
-        Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(47, 20)
-        Me.LinkLabel1.TabIndex = 0
-        Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "Сайт"
-        Me.LinkLabel1.VisitedLinkColor = System.Drawing.Color.White
+        Me.siteLink.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
+        Me.siteLink.AutoSize = True
+        Me.siteLink.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.siteLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.siteLink.LinkColor = System.Drawing.Color.White
+        Me.siteLink.Location = New System.Drawing.Point(3, 20)
+        Me.siteLink.Name = "siteLink"
+        Me.siteLink.Size = New System.Drawing.Size(47, 20)
+        Me.siteLink.TabIndex = 0
+        Me.siteLink.TabStop = True
+        Me.siteLink.Text = "Сайт"
+        Me.siteLink.VisitedLinkColor = System.Drawing.Color.White
         '
-        'LinkLabel2
+        'blogLink
         '
-        Me.LinkLabel2.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
-        Me.LinkLabel2.AutoSize = True
-        Me.LinkLabel2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.LinkLabel2.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkLabel2.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel2.Location = New System.Drawing.Point(56, 20)
-        Me.LinkLabel2.Name = "LinkLabel2"
-        Me.LinkLabel2.Size = New System.Drawing.Size(46, 20)
-        Me.LinkLabel2.TabIndex = 1
-        Me.LinkLabel2.TabStop = True
-        Me.LinkLabel2.Text = "Блог"
-        Me.LinkLabel2.VisitedLinkColor = System.Drawing.Color.White
+        Me.blogLink.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
+        Me.blogLink.AutoSize = True
+        Me.blogLink.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.blogLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.blogLink.LinkColor = System.Drawing.Color.White
+        Me.blogLink.Location = New System.Drawing.Point(56, 20)
+        Me.blogLink.Name = "blogLink"
+        Me.blogLink.Size = New System.Drawing.Size(46, 20)
+        Me.blogLink.TabIndex = 1
+        Me.blogLink.TabStop = True
+        Me.blogLink.Text = "Блог"
+        Me.blogLink.VisitedLinkColor = System.Drawing.Color.White
         '
-        'LinkLabel3
+        'androidGamesLink
         '
-        Me.LinkLabel3.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
-        Me.LinkLabel3.AutoSize = True
-        Me.LinkLabel3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.LinkLabel3.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkLabel3.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel3.Location = New System.Drawing.Point(108, 20)
-        Me.LinkLabel3.Name = "LinkLabel3"
-        Me.LinkLabel3.Size = New System.Drawing.Size(106, 20)
-        Me.LinkLabel3.TabIndex = 2
-        Me.LinkLabel3.TabStop = True
-        Me.LinkLabel3.Text = "Игры Android"
-        Me.LinkLabel3.VisitedLinkColor = System.Drawing.Color.White
+        Me.androidGamesLink.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
+        Me.androidGamesLink.AutoSize = True
+        Me.androidGamesLink.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.androidGamesLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.androidGamesLink.LinkColor = System.Drawing.Color.White
+        Me.androidGamesLink.Location = New System.Drawing.Point(108, 20)
+        Me.androidGamesLink.Name = "androidGamesLink"
+        Me.androidGamesLink.Size = New System.Drawing.Size(106, 20)
+        Me.androidGamesLink.TabIndex = 2
+        Me.androidGamesLink.TabStop = True
+        Me.androidGamesLink.Text = "Игры Android"
+        Me.androidGamesLink.VisitedLinkColor = System.Drawing.Color.White
         '
-        'LinkLabel4
+        'androidAppsLink
         '
-        Me.LinkLabel4.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
-        Me.LinkLabel4.AutoSize = True
-        Me.LinkLabel4.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.LinkLabel4.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkLabel4.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel4.Location = New System.Drawing.Point(220, 20)
-        Me.LinkLabel4.Name = "LinkLabel4"
-        Me.LinkLabel4.Size = New System.Drawing.Size(156, 20)
-        Me.LinkLabel4.TabIndex = 3
-        Me.LinkLabel4.TabStop = True
-        Me.LinkLabel4.Text = "Программы Android"
-        Me.LinkLabel4.VisitedLinkColor = System.Drawing.Color.White
+        Me.androidAppsLink.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
+        Me.androidAppsLink.AutoSize = True
+        Me.androidAppsLink.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.androidAppsLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.androidAppsLink.LinkColor = System.Drawing.Color.White
+        Me.androidAppsLink.Location = New System.Drawing.Point(220, 20)
+        Me.androidAppsLink.Name = "androidAppsLink"
+        Me.androidAppsLink.Size = New System.Drawing.Size(156, 20)
+        Me.androidAppsLink.TabIndex = 3
+        Me.androidAppsLink.TabStop = True
+        Me.androidAppsLink.Text = "Программы Android"
+        Me.androidAppsLink.VisitedLinkColor = System.Drawing.Color.White
         '
-        'LinkLabel5
+        'webServicesLink
         '
-        Me.LinkLabel5.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
-        Me.LinkLabel5.AutoSize = True
-        Me.LinkLabel5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.LinkLabel5.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkLabel5.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel5.Location = New System.Drawing.Point(382, 20)
-        Me.LinkLabel5.Name = "LinkLabel5"
-        Me.LinkLabel5.Size = New System.Drawing.Size(106, 20)
-        Me.LinkLabel5.TabIndex = 4
-        Me.LinkLabel5.TabStop = True
-        Me.LinkLabel5.Text = "Веб-сервисы"
-        Me.LinkLabel5.VisitedLinkColor = System.Drawing.Color.White
+        Me.webServicesLink.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
+        Me.webServicesLink.AutoSize = True
+        Me.webServicesLink.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.webServicesLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.webServicesLink.LinkColor = System.Drawing.Color.White
+        Me.webServicesLink.Location = New System.Drawing.Point(382, 20)
+        Me.webServicesLink.Name = "webServicesLink"
+        Me.webServicesLink.Size = New System.Drawing.Size(106, 20)
+        Me.webServicesLink.TabIndex = 4
+        Me.webServicesLink.TabStop = True
+        Me.webServicesLink.Text = "Веб-сервисы"
+        Me.webServicesLink.VisitedLinkColor = System.Drawing.Color.White
         '
-        'LinkLabel6
+        'windowsAppsLink
         '
-        Me.LinkLabel6.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
-        Me.LinkLabel6.AutoSize = True
-        Me.LinkLabel6.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.LinkLabel6.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkLabel6.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel6.Location = New System.Drawing.Point(494, 20)
-        Me.LinkLabel6.Name = "LinkLabel6"
-        Me.LinkLabel6.Size = New System.Drawing.Size(165, 20)
-        Me.LinkLabel6.TabIndex = 5
-        Me.LinkLabel6.TabStop = True
-        Me.LinkLabel6.Text = "Программы Windows"
-        Me.LinkLabel6.VisitedLinkColor = System.Drawing.Color.White
+        Me.windowsAppsLink.ActiveLinkColor = System.Drawing.Color.LightSkyBlue
+        Me.windowsAppsLink.AutoSize = True
+        Me.windowsAppsLink.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
+        Me.windowsAppsLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.windowsAppsLink.LinkColor = System.Drawing.Color.White
+        Me.windowsAppsLink.Location = New System.Drawing.Point(494, 20)
+        Me.windowsAppsLink.Name = "windowsAppsLink"
+        Me.windowsAppsLink.Size = New System.Drawing.Size(165, 20)
+        Me.windowsAppsLink.TabIndex = 5
+        Me.windowsAppsLink.TabStop = True
+        Me.windowsAppsLink.Text = "Программы Windows"
+        Me.windowsAppsLink.VisitedLinkColor = System.Drawing.Color.White
         '
         'MainForm
         '

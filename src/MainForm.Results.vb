@@ -454,27 +454,27 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub siteLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles siteLink.LinkClicked
         OpenWebPage("https://maker-site.example/")
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+    Private Sub blogLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles blogLink.LinkClicked
         OpenWebPage("https://maker-blog.example/")
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+    Private Sub androidGamesLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles androidGamesLink.LinkClicked
         OpenWebPage("https://maker-site.example/android-games")
     End Sub
 
-    Private Sub LinkLabel4_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
+    Private Sub androidAppsLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles androidAppsLink.LinkClicked
         OpenWebPage("https://maker-site.example/android-apps")
     End Sub
 
-    Private Sub LinkLabel5_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
+    Private Sub webServicesLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles webServicesLink.LinkClicked
         OpenWebPage("https://maker-site.example/web-services")
     End Sub
 
-    Private Sub LinkLabel6_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
+    Private Sub windowsAppsLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles windowsAppsLink.LinkClicked
         OpenWebPage("https://maker-site.example/windows-apps")
     End Sub
 

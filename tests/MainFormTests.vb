@@ -218,8 +218,7 @@ Public Class MainFormTests
         Try
             FormDriver.Run(
                 Sub(driver)
-                    For index As Integer = 1 To 6
-                        Dim link As LinkLabel = driver.Find(Of LinkLabel)("LinkLabel" & index.ToString())
+                    For Each link As LinkLabel In driver.Find(Of FlowLayoutPanel)("linksPanel").Controls
                         driver.RaiseProtected("OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)), link)
                     Next
                     Assert.Equal(Enumerable.Repeat("Ошибка", 6), driver.Messages)
