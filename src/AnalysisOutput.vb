@@ -88,7 +88,7 @@ Public Class AnalysisResults
         End If
 
         If entry.Timestamp IsNot Nothing Then
-            Dim timestamp As DateTimeOffset = CType(entry.Timestamp, DateTimeOffset)
+            Dim timestamp As DateTimeOffset = entry.Timestamp.Value
             ' DateTimeOffset compares instants, so lines with mixed offsets still give the
             ' true earliest and latest.
             If FirstTimestamp Is Nothing OrElse timestamp < FirstTimestamp Then
@@ -277,8 +277,8 @@ Public Class AnalysisResults
         table.Rows.Add("Уникальных URL", RequestTargets.Count.ToString("N0", CultureInfo.CurrentCulture))
         table.Rows.Add("Уникальных User-Agent", UserAgents.Count.ToString("N0", CultureInfo.CurrentCulture))
         table.Rows.Add("Отдано данных", HumanizeBytes(TotalBytesSent))
-        table.Rows.Add("Начало периода", If(FirstTimestamp Is Nothing, "—", CType(FirstTimestamp, DateTimeOffset).ToString("dd.MM.yyyy HH:mm:ss zzz")))
-        table.Rows.Add("Конец периода", If(LastTimestamp Is Nothing, "—", CType(LastTimestamp, DateTimeOffset).ToString("dd.MM.yyyy HH:mm:ss zzz")))
+        table.Rows.Add("Начало периода", If(FirstTimestamp Is Nothing, "—", FirstTimestamp.Value.ToString("dd.MM.yyyy HH:mm:ss zzz")))
+        table.Rows.Add("Конец периода", If(LastTimestamp Is Nothing, "—", LastTimestamp.Value.ToString("dd.MM.yyyy HH:mm:ss zzz")))
         If Detection IsNot Nothing Then
             table.Rows.Add("Определённый формат", Detection.FormatName)
             table.Rows.Add("Уверенность определения", Detection.ConfidencePercent.ToString(CultureInfo.CurrentCulture) & "%")

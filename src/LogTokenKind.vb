@@ -1,5 +1,3 @@
-Imports System.Collections.Generic
-
 ''' <summary>
 ''' How a token was delimited: bare, in double quotes, or in brackets.
 ''' </summary>

@@ -556,7 +556,7 @@ Partial Public Class MainForm
 
     Private Sub WorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs)
         browseButton.Enabled = True
-        startButton.Enabled = If(selectedFiles IsNot Nothing AndAlso selectedFiles.Length > 0, True, False)
+        startButton.Enabled = selectedFiles IsNot Nothing AndAlso selectedFiles.Length > 0
         cancelAnalysisButton.Enabled = False
 
         ' On cancel or error, currentResults and the grids are not replaced here.
